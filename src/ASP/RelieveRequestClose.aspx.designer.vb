@@ -7,6 +7,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class ns_relieverequestclose_aspx
         Inherits Global.NS_RelieveRequestClose
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
@@ -101,7 +102,7 @@ Namespace ASP
             parameterContainer.Controls(2).RenderControl(__w)
             parameterContainer.Controls(3).RenderControl(__w)
             parameterContainer.Controls(4).RenderControl(__w)
-            Me.WriteUTF8ResourceString(__w, 0, 4376, True)
+            Me.WriteUTF8ResourceString(__w, 703, 1552, True)
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("Pt_no")))
             __w.Write("');" & vbCrLf & "            $('#txtPt_Name').text('")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("Pt_Name")))
@@ -123,7 +124,7 @@ Namespace ASP
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("BillDate")))
             __w.Write("');" & vbCrLf & "            $('#txtDoctorName').text('")
             __w.Write(HttpUtility.JavaScriptStringEncode(Request("DoctorName")))
-            Me.WriteUTF8ResourceString(__w, 4376, 507, True)
+            Me.WriteUTF8ResourceString(__w, 3316, 79, True)
         End Sub
 
         <DebuggerNonUserCode()>
@@ -478,7 +479,7 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControl__control8(__ctrl As Control)
             Dim parser As IParserAccessor = __ctrl
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(4883, 636, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3888, 467, True))
             Dim patientNoLabel As HtmlGenericControl = __BuildControllblPatientNo()
             parser.AddParsedSubObject(patientNoLabel)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                       </td>" & vbCrLf & "                       <td style=""width:1px;height:20px;"">:</td>" & vbCrLf & "                       <td style=""height:auto;width:30%"">" & vbCrLf & "                           "))
@@ -526,13 +527,13 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl("</td>" & vbCrLf & "                               <td style=""width:1px"">:</td>" & vbCrLf & "                               <td>" & vbCrLf & "                           "))
             Dim requestDateText As HtmlGenericControl = __BuildControltxtPt_Reqdate()
             parser.AddParsedSubObject(requestDateText)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5519, 396, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8262, 203, True))
             Dim requestRemarksLabel As HtmlGenericControl = __BuildControlLabel2()
             parser.AddParsedSubObject(requestRemarksLabel)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                       </td>" & vbCrLf & "                        <td style=""width:1px;height:20px;"">:</td>" & vbCrLf & "                       <td align=""left"" style=""width: 75%"">" & vbCrLf & "                           "))
             Dim requestRemarksText As HtmlGenericControl = __BuildControlIrcRemarks()
             parser.AddParsedSubObject(requestRemarksText)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(5915, 292, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(8862, 173, True))
             Dim requestCloseCheck As HtmlInputCheckBox = __BuildControlchkReq_Close()
             parser.AddParsedSubObject(requestCloseCheck)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                           "))
@@ -553,7 +554,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                       </td>" & vbCrLf & "                        <td style=""width:1px;height:20px;"">:</td>" & vbCrLf & "                       <td align=""left"" style=""width: 75%"">" & vbCrLf & "                           "))
             Dim remarksText As HtmlTextArea = __BuildControltxtRemarks()
             parser.AddParsedSubObject(remarksText)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(6207, 358, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(10460, 179, True))
             Dim saveButton As HtmlInputButton = __BuildControlbtnSettingSave()
             parser.AddParsedSubObject(saveButton)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                       " & vbCrLf & "                    <input type=""button"" id=""btnSettingClose"" class=""NewButton"" accesskey=""O"" style=""height: 30px; width: 100px;"" value=""Close[Alt + O]"" />" & vbCrLf & "                </div>" & vbCrLf & "                "))
@@ -601,7 +602,7 @@ Namespace ASP
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
             Dim progress As UpdateProgress = __BuildControlupdateProgress1()
             parser.AddParsedSubObject(progress)
-            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(6565, 259, True))
+            parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3789, 14, True))
             Dim panel As UpdatePanel = __BuildControlUpdatePanel1()
             parser.AddParsedSubObject(panel)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
