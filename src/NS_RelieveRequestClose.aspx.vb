@@ -38,7 +38,7 @@ Partial Public Class NS_RelieveRequestClose
                     txtRelDate.Value = DateTime.Now.ToString("dd/MM/yyyy hh:mm:ss tt", System.Globalization.CultureInfo.InvariantCulture)
                 End If
                 If Not txtRelDate.Value = "" Then GF.ConvertToDate(txtRelDate.Value, dRelDate, "dd/MM/yyyy hh:mm:ss tt")
-                If Not Request("Req_Date") = "" Then GF.ConvertToDate(Request("Req_Date"), relDate, "dd/MM/yyyy HH:MM:ss")
+                If Not Request("Req_Date") = "" Then GF.ConvertToDate(Request("Req_Date"), relDate, "dd/MM/yyyy HH:mm:ss")
 
                 If dRelDate < relDate Then
                     RunScript("ShowError('Warning','Release date must be greater than release request date');")
