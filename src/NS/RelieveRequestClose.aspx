@@ -55,6 +55,17 @@
     <script src="../js/jquery.datetimepicker.js"></script>
 <script type="text/javascript">
       jQuery(document).ready(function () {
+          InsertPatDet();
+          LoadDatepicker();
+          $(document).on('change', '#chkReq_Close', function () {
+              $('#txtRemarks').prop('disabled', !this.checked);
+          });
+          $(document).on('click', '#btnSettingClose', function () {
+              window.close();
+          });
+      });
+
+      function InsertPatDet() {
          $('#txtPt_No').text('<%=HttpUtility.JavaScriptStringEncode(Request("Pt_no")) %>');
             $('#txtPt_Name').text('<%=HttpUtility.JavaScriptStringEncode(Request("Pt_Name")) %>');
             $('#txtPt_Age').text('<%=HttpUtility.JavaScriptStringEncode(Request("Pt_Age")) %>');
@@ -66,11 +77,29 @@
             $('#IrcRemarks').text('<%=HttpUtility.JavaScriptStringEncode(Request("Irc_Remarks")) %>');
             $('#txtBilldate').text('<%=HttpUtility.JavaScriptStringEncode(Request("BillDate")) %>');
             $('#txtDoctorName').text('<%=HttpUtility.JavaScriptStringEncode(Request("DoctorName")) %>');
+      }
 
-            
-              });    
-            
-               
+      function LoadDatepicker() {
+          if ($('#hdnRelDateEdit').val() == 'Y') {
+              $.datetimepicker.setDateFormatter({
+                  // the picker's own parser reads hh with AM/PM an hour early
+                  parseDate: function (text, format) {
+                      var part = /^(\d\d)\/(\d\d)\/(\d{4}) (\d\d):(\d\d):(\d\d) ([AP])M$/.exec(text);
+                      return part ? new Date(part[3], part[2] - 1, part[1], part[4] % 12 + (part[7] == 'P' ? 12 : 0), part[5], part[6]) : new DateFormatter().parseDate(text, format);
+                  },
+                  formatDate: function (date, format) { return new DateFormatter().formatDate(date, format); }
+              });
+              $('#txtRelDate').prop('disabled', false).datetimepicker({ format: 'd/m/Y h:i:s A' });
+          }
+      }
+
+      function ShowError(title, message) {
+          $('<div></div>').text(message).dialog({ title: title, modal: true, buttons: { OK: function () { $(this).dialog('close'); } } });
+      }
+
+      function ShowSuccess() {
+          ShowError('Success', 'Relieve request is closed');
+      }
 </script>
 </head>
 <body>
