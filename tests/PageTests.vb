@@ -1,10 +1,11 @@
 Imports System.Globalization
 Imports System.Net
 Imports System.Net.Http
+Imports OpenQA.Selenium
 Imports Xunit
 
+<Collection("Site")>
 Public Class PageTests
-    Implements IClassFixture(Of Site)
 
     Private ReadOnly site As Site
     Private ReadOnly ipNo As String = "IP" & Guid.NewGuid().ToString("N").Substring(0, 12)
@@ -121,6 +122,58 @@ Public Class PageTests
         browser.Open(PageUrl("none"), userCode)
         Assert.Contains("ShowError('Error','Request is not Closed');", browser.Save("chkReq_Close", "on"))
         Assert.Equal("O", Bed("BS_STATUS"))
+    End Sub
+
+    ' In headless Chromium, signed in through the stand-in.
+    Private Function OpenInChromium(Optional holdsRelDateEdit As Boolean = False) As IWebDriver
+        If holdsRelDateEdit Then GrantRelDateEdit(userCode, "NS")
+        Dim chromium As IWebDriver = site.Chromium
+        chromium.Navigate().GoToUrl(Site.Address & "/Login.aspx?HoCode=H1&UserName=Nurse&UserCode=" & userCode & "&ReturnUrl=" & WebUtility.UrlEncode(PageUrl()))
+        Return chromium
+    End Function
+
+    <Fact>
+    Public Sub UntickedSaveShowsTheWarningAndKeepsTheDetails()
+        Dim chromium As IWebDriver = OpenInChromium()
+        chromium.FindElement(By.Id("btnSettingSave")).Click()
+        Assert.Equal("Mark issue relieve request", chromium.FindElement(By.CssSelector(".ui-dialog-content")).Text)
+        Assert.Equal("Warning", chromium.FindElement(By.CssSelector(".ui-dialog-title")).Text)
+        Assert.Equal("Ann O'Neil", chromium.FindElement(By.Id("txtPt_Name")).Text)
+    End Sub
+
+    <Fact>
+    Public Sub TickedSaveSavesTheTypedRemarks()
+        Dim chromium As IWebDriver = OpenInChromium()
+        Assert.False(chromium.FindElement(By.Id("txtRemarks")).Enabled)
+        chromium.FindElement(By.Id("chkReq_Close")).Click()
+        chromium.FindElement(By.Id("txtRemarks")).SendKeys("Relieved by ward")
+        chromium.FindElement(By.Id("btnSettingSave")).Click()
+        Assert.Equal("Relieve request is closed", chromium.FindElement(By.CssSelector(".ui-dialog-content")).Text)
+        Assert.Equal("Relieved by ward", Request("IRC_ISSUE_REMARKS"))
+    End Sub
+
+    <Fact>
+    Public Sub HolderOfRelDateEditPicksAnEarlierReleaseDate()
+        Dim chromium As IWebDriver = OpenInChromium(holdsRelDateEdit:=True)
+        chromium.FindElement(By.Id("txtRelDate")).Click()
+        chromium.FindElement(By.CssSelector(".xdsoft_prev")).Click()
+        chromium.FindElement(By.CssSelector("td[data-date='15'][data-month='" & (DateTime.Now.AddMonths(-1).Month - 1) & "']")).Click()
+        Dim picked As DateTime = DateTime.ParseExact(chromium.FindElement(By.Id("txtRelDate")).GetAttribute("value"), "dd/MM/yyyy hh:mm:ss tt", CultureInfo.InvariantCulture)
+        Assert.True(picked < DateTime.Today)
+        chromium.FindElement(By.Id("chkReq_Close")).Click()
+        chromium.FindElement(By.Id("btnSettingSave")).Click()
+        Assert.Equal("Relieve request is closed", chromium.FindElement(By.CssSelector(".ui-dialog-content")).Text)
+        Assert.Equal(picked, Request("IRC_REL_DATE"))
+    End Sub
+
+    <Fact>
+    Public Sub CloseClosesTheWindow()
+        Dim chromium As IWebDriver = OpenInChromium()
+        Dim opener As String = chromium.CurrentWindowHandle
+        DirectCast(chromium, IJavaScriptExecutor).ExecuteScript("window.open(location.href, 'request')")
+        chromium.SwitchTo().Window("request").FindElement(By.Id("btnSettingClose")).Click()
+        Assert.Equal({opener}, chromium.WindowHandles)
+        chromium.SwitchTo().Window(opener)
     End Sub
 
 End Class

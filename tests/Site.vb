@@ -3,8 +3,14 @@ Imports System.Net
 Imports System.Net.Http
 Imports System.Text.RegularExpressions
 Imports Npgsql
+Imports OpenQA.Selenium.Chrome
 
 ' The site as ./serve runs it, and a nurse's browser session against it.
+<Xunit.CollectionDefinition("Site")>
+Public Class SiteCollection
+    Implements Xunit.ICollectionFixture(Of Site)
+End Class
+
 Public Class Site
     Implements IDisposable
 
@@ -12,6 +18,7 @@ Public Class Site
     Public ReadOnly Root As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly ConnectionString As String
     Private ReadOnly server As Process
+    Private headlessChromium As ChromeDriver
 
     Public Sub New()
         Do Until File.Exists(Path.Combine(Root, "serve"))
@@ -42,7 +49,20 @@ Public Class Site
         End Using
     End Function
 
+    Public ReadOnly Property Chromium As ChromeDriver
+        Get
+            If headlessChromium Is Nothing Then
+                Dim options As New ChromeOptions With {.BinaryLocation = "/usr/bin/chromium"}
+                options.AddArguments("--headless", "--no-sandbox", "--disable-gpu", "--disable-quic", "--no-first-run", "--disable-background-networking", "--disable-component-update", "--disable-sync")
+                headlessChromium = New ChromeDriver(ChromeDriverService.CreateDefaultService("/usr/bin", "chromedriver"), options)
+                headlessChromium.Manage().Timeouts().ImplicitWait = TimeSpan.FromSeconds(10)
+            End If
+            Return headlessChromium
+        End Get
+    End Property
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        headlessChromium?.Quit()
         Process.Start("kill", server.Id.ToString()).WaitForExit()
         server.WaitForExit()
     End Sub
