@@ -58,6 +58,7 @@ Partial Public Class NS_RelieveRequestClose
                 Return False
             End If
         Catch ex As Exception
+            GF.AddToLogFile("Method : " & System.Reflection.MethodInfo.GetCurrentMethod.Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             RunScript("ShowError('Error','Request is not Closed');")
             Return False
         End Try
