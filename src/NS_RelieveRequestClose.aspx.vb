@@ -29,7 +29,7 @@ Partial Public Class NS_RelieveRequestClose
         Dim NSBLL As New NurseStationBLL
         Dim GF As New GenFunction
         Dim dRelDate As DateTime
-        Dim relDate As DateTime
+        Dim reqDate As DateTime
         Try
             If chkReq_Close.Checked = True Then
 
@@ -38,9 +38,9 @@ Partial Public Class NS_RelieveRequestClose
                     txtRelDate.Value = DateTime.Now.ToString("dd/MM/yyyy hh:mm:ss tt", System.Globalization.CultureInfo.InvariantCulture)
                 End If
                 If Not txtRelDate.Value = "" Then GF.ConvertToDate(txtRelDate.Value, dRelDate, "dd/MM/yyyy hh:mm:ss tt")
-                If Not Request("Req_Date") = "" Then GF.ConvertToDate(Request("Req_Date"), relDate, "dd/MM/yyyy HH:mm:ss")
+                If Not Request("Req_Date") = "" Then GF.ConvertToDate(Request("Req_Date"), reqDate, "dd/MM/yyyy HH:mm:ss")
 
-                If dRelDate < relDate Then
+                If dRelDate < reqDate Then
                     RunScript("ShowError('Warning','Release date must be greater than release request date');")
                     RunScript("InsertPatDet();LoadDatepicker();")
                     chkReq_Close.Checked = False
